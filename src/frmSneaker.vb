@@ -42,6 +42,30 @@ Public Class frmSneaker
 
 #End Region
 
+    ' Fills the brand list, shows the default picture and restores the saved back color and date display
+    Private Sub frmSneaker_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        'Fills the brand combo box with the brands that ImageChange knows
+        cmbBrand.Items.AddRange(New Object() {"Adidas", "Reebok", "Nike", "Etonic", "Converse"})
+
+        'No brand is chosen yet, so this shows the default picture
+        ImageChange()
+
+        'Reads the saved background color (white where nothing is saved) and sets the radio marks
+        m_intBackColor = GetSetting("SNEAKERQUOTE", "Startup", "BackColor", Color.White.ToArgb)
+        Me.BackColor = Color.FromArgb(m_intBackColor)
+        mnuColDefault.Checked = (m_intBackColor = Color.White.ToArgb)
+        mnuColCustom.Checked = Not mnuColDefault.Checked
+
+        'Reads the saved date display (off where nothing is saved) and sets the timer, label and menus
+        m_blnDateDisplay = GetSetting("SNEAKERQUOTE", "Startup", "DateDisplay", False)
+        tmrSneaker.Enabled = m_blnDateDisplay
+        lblDateAndTime.Visible = m_blnDateDisplay
+        mnuDTOn.Enabled = Not m_blnDateDisplay
+        mnuDTOff.Enabled = m_blnDateDisplay
+
+    End Sub
+
     ' Changes the selected image when a brand is selected in the combo box
     Private Sub cmbBrand_SelectionChangeCommitted(ByVal sender As Object, _
     ByVal e As System.EventArgs) Handles cmbBrand.SelectionChangeCommitted
@@ -155,6 +179,54 @@ ByVal e As System.EventArgs) Handles chkCrossTrainers.CheckedChanged
             picBrand.Image = System.Drawing.Image.FromFile(cmbBrand.SelectedItem & ".gif")
 
         End If
+
+    End Sub
+
+    ' This procedure changes the picture and enables the styles once both a size and a brand are chosen
+    Public Sub SizeAndBrand()
+
+        'Changes the picture for the chosen brand
+        ImageChange()
+
+        'Enables the style check boxes when both combo boxes have a selection
+        If cmbSize.SelectedItem <> Nothing And cmbBrand.SelectedItem <> Nothing Then
+            chkCrossTrainers.Enabled = True
+            chkBasketball.Enabled = True
+            chkFitness.Enabled = True
+            chkRunning.Enabled = True
+            chkWalking.Enabled = True
+        End If
+
+    End Sub
+
+    ' This procedure adds up the pairs of the checked styles and shows the quote total in lblTotal
+    Private Sub btnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        'Price per pair of the chosen brand and size
+        Dim decPrice As Decimal
+        Select Case cmbBrand.SelectedItem & " " & cmbSize.SelectedItem
+            Case "Adidas Adult" : decPrice = 65
+            Case "Adidas Child" : decPrice = 45
+            Case "Reebok Adult" : decPrice = 55
+            Case "Reebok Child" : decPrice = 40
+            Case "Nike Adult" : decPrice = 70
+            Case "Nike Child" : decPrice = 50
+            Case "Etonic Adult" : decPrice = 50
+            Case "Etonic Child" : decPrice = 35
+            Case "Converse Adult" : decPrice = 45
+            Case "Converse Child" : decPrice = 30
+        End Select
+
+        'Counts the pairs of the checked styles only
+        Dim intPairs As Integer
+        If chkCrossTrainers.Checked = True Then intPairs += lstNumCrosstrainers.Value
+        If chkBasketball.Checked = True Then intPairs += lstNumBasketball.Value
+        If chkFitness.Checked = True Then intPairs += lstNumFitness.Value
+        If chkRunning.Checked = True Then intPairs += lstNumRunning.Value
+        If chkWalking.Checked = True Then intPairs += lstNumWalking.Value
+
+        'Shows the total as currency
+        lblTotal.Text = FormatCurrency(intPairs * decPrice)
 
     End Sub
 
