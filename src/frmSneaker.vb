@@ -478,17 +478,16 @@ ByVal e As System.EventArgs) Handles chkCrossTrainers.CheckedChanged
     Private Sub mnuColCustom_Click(ByVal sender As System.Object, ByVal e As _
     System.EventArgs) Handles mnuColCustom.Click
 
-        'Shows the color dialog options and sets the background color to the selected color 
-        dlgSneaker.ShowDialog()
-        ' ShowDialog's result is not checked. On Cancel the dialog keeps its last colour (black
-        ' the first time) and that colour is still applied and saved.
-        Me.BackColor = dlgSneaker.Color
-        mnuColDefault.Checked = False
-        mnuColCustom.Checked = True
-        'Sets the variable to the background color 
-        m_intBackColor = dlgSneaker.Color.ToArgb
-        'Puts the variable in the registry
-        SaveSetting("SNEAKERQUOTE", "Startup", "BackColor", m_intBackColor)
+        'Shows the color dialog options and sets the background color to the selected color on OK only
+        If dlgSneaker.ShowDialog() = DialogResult.OK Then
+            Me.BackColor = dlgSneaker.Color
+            mnuColDefault.Checked = False
+            mnuColCustom.Checked = True
+            'Sets the variable to the background color 
+            m_intBackColor = dlgSneaker.Color.ToArgb
+            'Puts the variable in the registry
+            SaveSetting("SNEAKERQUOTE", "Startup", "BackColor", m_intBackColor)
+        End If
 
     End Sub
 
