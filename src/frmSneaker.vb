@@ -268,9 +268,9 @@ ByVal e As System.EventArgs) Handles chkCrossTrainers.CheckedChanged
         lstNumRunning.Text = 0
         lstNumWalking.Text = 0
 
-        ' Set image to default and run procedure to 
-        picBrand.Image = System.Drawing.Image.FromFile("sneakerquote.gif")
-        ' With the brand cleared, ImageChange loads the default picture again.
+        ' Release the current image and run procedure to set the default image
+        picBrand.Image.Dispose()
+        ' With the brand cleared, ImageChange loads the default picture.
         ImageChange()
 
         ' Set total in lblTotal to nothing
