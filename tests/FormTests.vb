@@ -212,7 +212,7 @@ Public Class FormTests
     End Sub
 
     <Fact>
-    Public Sub Colors_RandomAndDefault_SetBackColorMarksAndSaveIt()
+    Public Sub Colors_RandomAndDefault_SetBackColorMarksAndSaveIt_CancelledCustomKeepsIt()
         Dim f = Start()
         f.MenuItem1.PerformClick()
         Assert.NotEqual(Color.White.ToArgb, f.BackColor.ToArgb)
@@ -225,5 +225,20 @@ Public Class FormTests
         Assert.True(f.mnuColDefault.Checked)
         Assert.False(f.mnuColCustom.Checked)
         Assert.Equal("-1", GetSetting("SNEAKERQUOTE", "Startup", "BackColor"))
+
+        ' Custom, cancelled: the dialog's colour is neither applied nor saved
+        f.dlgSneaker = New CancelledColorDialog With {.Color = Color.Red}
+        f.mnuColCustom.PerformClick()
+        Assert.Equal(Color.White.ToArgb, f.BackColor.ToArgb)
+        Assert.True(f.mnuColDefault.Checked)
+        Assert.Equal("-1", GetSetting("SNEAKERQUOTE", "Startup", "BackColor"))
     End Sub
+
+    ' A colour dialog that the user cancels at once
+    Private Class CancelledColorDialog
+        Inherits ColorDialog
+        Protected Overrides Function RunDialog(hwndOwner As IntPtr) As Boolean
+            Return False
+        End Function
+    End Class
 End Class
