@@ -24,11 +24,11 @@ Partial Class frmSneaker
         Me.mnuDateAndTime = New System.Windows.Forms.MenuItem
         Me.mnuDTOn = New System.Windows.Forms.MenuItem
         Me.mnuDTOff = New System.Windows.Forms.MenuItem
-        Me.MenuItem4 = New System.Windows.Forms.MenuItem
+        Me.mnuColors = New System.Windows.Forms.MenuItem
         Me.mnuColDefault = New System.Windows.Forms.MenuItem
         Me.mnuColCustom = New System.Windows.Forms.MenuItem
-        Me.MenuItem1 = New System.Windows.Forms.MenuItem
-        Me.MenuItem2 = New System.Windows.Forms.MenuItem
+        Me.mnuColRandom = New System.Windows.Forms.MenuItem
+        Me.mnuHelp = New System.Windows.Forms.MenuItem
         Me.mnuAbout = New System.Windows.Forms.MenuItem
         Me.cmbBrand = New System.Windows.Forms.ComboBox
         Me.grpStyle = New System.Windows.Forms.GroupBox
@@ -60,7 +60,7 @@ Partial Class frmSneaker
         '
         'mnuSneaker
         '
-        Me.mnuSneaker.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuFile, Me.mnuPreferences, Me.MenuItem2})
+        Me.mnuSneaker.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuFile, Me.mnuPreferences, Me.mnuHelp})
         '
         'mnuFile
         '
@@ -76,7 +76,7 @@ Partial Class frmSneaker
         'mnuPreferences
         '
         Me.mnuPreferences.Index = 1
-        Me.mnuPreferences.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuDateAndTime, Me.MenuItem4})
+        Me.mnuPreferences.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuDateAndTime, Me.mnuColors})
         Me.mnuPreferences.Text = "&Preferences"
         '
         'mnuDateAndTime
@@ -95,11 +95,11 @@ Partial Class frmSneaker
         Me.mnuDTOff.Index = 1
         Me.mnuDTOff.Text = "&Off"
         '
-        'MenuItem4
+        'mnuColors
         '
-        Me.MenuItem4.Index = 1
-        Me.MenuItem4.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuColDefault, Me.mnuColCustom, Me.MenuItem1})
-        Me.MenuItem4.Text = "&Colors"
+        Me.mnuColors.Index = 1
+        Me.mnuColors.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuColDefault, Me.mnuColCustom, Me.mnuColRandom})
+        Me.mnuColors.Text = "&Colors"
         '
         'mnuColDefault
         '
@@ -113,16 +113,16 @@ Partial Class frmSneaker
         Me.mnuColCustom.RadioCheck = True
         Me.mnuColCustom.Text = "C&ustom"
         '
-        'MenuItem1
+        'mnuColRandom
         '
-        Me.MenuItem1.Index = 2
-        Me.MenuItem1.Text = "Random"
+        Me.mnuColRandom.Index = 2
+        Me.mnuColRandom.Text = "Random"
         '
-        'MenuItem2
+        'mnuHelp
         '
-        Me.MenuItem2.Index = 2
-        Me.MenuItem2.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuAbout})
-        Me.MenuItem2.Text = "&Help"
+        Me.mnuHelp.Index = 2
+        Me.mnuHelp.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuAbout})
+        Me.mnuHelp.Text = "&Help"
         '
         'mnuAbout
         '
@@ -334,7 +334,7 @@ Partial Class frmSneaker
     End Sub
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
-    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuHelp As System.Windows.Forms.MenuItem
     Friend WithEvents cmbBrand As System.Windows.Forms.ComboBox
     Friend WithEvents grpStyle As System.Windows.Forms.GroupBox
     Friend WithEvents chkWalking As System.Windows.Forms.CheckBox
@@ -357,7 +357,7 @@ Partial Class frmSneaker
     Friend WithEvents mnuAbout As System.Windows.Forms.MenuItem
     Friend WithEvents mnuPreferences As System.Windows.Forms.MenuItem
     Friend WithEvents mnuDateAndTime As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuColors As System.Windows.Forms.MenuItem
     Friend WithEvents mnuDTOn As System.Windows.Forms.MenuItem
     Friend WithEvents mnuDTOff As System.Windows.Forms.MenuItem
     Friend WithEvents mnuColDefault As System.Windows.Forms.MenuItem
@@ -366,6 +366,6 @@ Partial Class frmSneaker
     Friend WithEvents tmrSneaker As System.Windows.Forms.Timer
     Friend WithEvents lblDateAndTime As System.Windows.Forms.Label
     Friend WithEvents dlgSneaker As System.Windows.Forms.ColorDialog
-    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuColRandom As System.Windows.Forms.MenuItem
 #End Region
 End Class

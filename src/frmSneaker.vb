@@ -493,7 +493,7 @@ ByVal e As System.EventArgs) Handles chkCrossTrainers.CheckedChanged
 
 
     ' Generates three random numbers, creates a random color with those numbers and saves it to the registry
-    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
+    Private Sub mnuColRandom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuColRandom.Click
 
         'Integer variables for RGB values 
         Dim rintR As Integer

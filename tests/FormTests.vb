@@ -80,7 +80,7 @@ Public Class FormTests
     <Fact>
     Public Sub SavedColorAndClock_ComeBackAtNextStart()
         Dim f = Start()
-        f.MenuItem1.PerformClick()
+        f.mnuColRandom.PerformClick()
         f.mnuDTOn.PerformClick()
         Dim intColor = f.BackColor.ToArgb
 
@@ -214,7 +214,7 @@ Public Class FormTests
     <Fact>
     Public Sub Colors_RandomAndDefault_SetBackColorMarksAndSaveIt_CancelledCustomKeepsIt()
         Dim f = Start()
-        f.MenuItem1.PerformClick()
+        f.mnuColRandom.PerformClick()
         Assert.NotEqual(Color.White.ToArgb, f.BackColor.ToArgb)
         Assert.True(f.mnuColCustom.Checked)
         Assert.False(f.mnuColDefault.Checked)
