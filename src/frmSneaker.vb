@@ -462,7 +462,7 @@ ByVal e As System.EventArgs) Handles chkCrossTrainers.CheckedChanged
     System.EventArgs) Handles mnuColDefault.Click
 
         'Sets the form's background color to white 
-        Me.BackColor = Color.FromArgb(255, 255, 255)
+        Me.BackColor = Color.White
         mnuColDefault.Checked = True
         ' Default and Custom are radio marks, so exactly one is checked after a colour change.
         mnuColCustom.Checked = False
